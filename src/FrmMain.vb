@@ -83,12 +83,6 @@ Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub ChoosePort()
-        Define.InitValue(2) = ToolStripComboBoxPort.Text.Trim
-        Common.SaveInitValue(2)
-        OpenPort()
-    End Sub
-
     Private Sub MenuPort_DropDownOpening(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuPort.DropDownOpening
         Dim name As String = ToolStripComboBoxPort.Text
         ToolStripComboBoxPort.Items.Clear()
@@ -96,18 +90,16 @@ Public Class FrmMain
         ToolStripComboBoxPort.Text = name
     End Sub
 
-    Private Sub ToolStripComboBoxPort_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripComboBoxPort.SelectedIndexChanged
-        If ToolStripComboBoxPort.SelectedIndex >= 0 Then ChoosePort()
-    End Sub
-
     ''' <summary>
-    ''' A typed name, such as a pseudo-terminal that the list does not show, is taken with Enter.
+    ''' The port is taken when the menu closes: a name chosen from the list, or typed, such as a
+    ''' pseudo-terminal that the list does not show.
     ''' </summary>
-    Private Sub ToolStripComboBoxPort_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ToolStripComboBoxPort.KeyDown
-        If e.KeyCode = Keys.Enter Then
-            ChoosePort()
-            MenuPort.HideDropDown()
-        End If
+    Private Sub MenuPort_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuPort.DropDownClosed
+        Dim name As String = ToolStripComboBoxPort.Text.Trim
+        If name = Define.InitValue(2) And (Define.COM.IsOpen Or name = "") Then Exit Sub
+        Define.InitValue(2) = name
+        Common.SaveInitValue(2)
+        OpenPort()
     End Sub
 
     Private Sub Baud_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click, ToolStripMenuItem2.Click, ToolStripMenuItem3.Click, ToolStripMenuItem4.Click, ToolStripMenuItem5.Click

@@ -66,7 +66,8 @@ Module ModbusRTU
         If reply(length - 2) <> (crc And &HFF) Or reply(length - 1) <> (crc >> 8) Or reply(0) <> Addr Then Return False
 
         If Func = 3 Then
-            If reply(2) <> 2 * Value Then Return False
+            ' The byte count field holds the low byte of the count (180 registers make 360 bytes).
+            If reply(2) <> ((2 * Value) And &HFF) Then Return False
             Dim start As Integer = Offset
             For i As Integer = 0 To 5
                 If ConfigBlock(i, 0) = Register Then start += ConfigBlock(i, 1)
