@@ -1,6 +1,3 @@
-Imports System.Collections.Concurrent
-Imports System.Threading
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
@@ -74,27 +71,32 @@ Public Module UI
     End Sub
 
     ''' <summary>
-    ''' Starts the program as a user does: saved settings, then FrmMain shown (its Load runs Works).
+    ''' Starts the program as a user does (saved settings, then FrmMain shown, whose Load runs
+    ''' Works), runs the body with it and closes it again. With a module link, the body starts once
+    ''' the program has identified the module.
     ''' </summary>
-    Public Function StartProgram(ByVal port As String, Optional ByVal language As String = "0", Optional ByVal baud As String = "9600") As HMP300.FrmMain
-        SaveSetting("HMP300", "Setting", "Port", port)
-        SaveSetting("HMP300", "Setting", "Language", language)
-        SaveSetting("HMP300", "Setting", "BaudRate", baud)
-        Messages.Clear()
-        OnTick = Nothing
-        Dim main As HMP300.FrmMain = HMP300.My.MyProject.Forms.FrmMain
-        main.Show()
-        Return main
-    End Function
-
-    Public Sub StopProgram()
-        HMP300.My.MyProject.Forms.FrmMain.Close()
-        Define.COM.Close()
-        Define.WorkNum = 0
-        Define.ComCmd = Nothing
-        Define.InitValue(0) = ""
-        Define.Tag_treeview = 0
-        Define.RemoteContorlFlag = 0
+    Public Sub RunProgram(ByVal body As Action(Of HMP300.FrmMain), Optional ByVal link As ModuleLink = Nothing, Optional ByVal baud As String = "9600")
+        Run(Sub()
+                SaveSetting("HMP300", "Setting", "Port", If(link Is Nothing, "", link.App))
+                SaveSetting("HMP300", "Setting", "Language", "0")
+                SaveSetting("HMP300", "Setting", "BaudRate", baud)
+                Messages.Clear()
+                OnTick = Nothing
+                Dim main As HMP300.FrmMain = HMP300.My.MyProject.Forms.FrmMain
+                Try
+                    main.Show()
+                    If link IsNot Nothing Then Pump(Function() Define.InitValue(0) = "HMP300-HV")
+                    body(main)
+                Finally
+                    main.Close()
+                    Define.COM.Close()
+                    Define.WorkNum = 0
+                    Define.ComCmd = Nothing
+                    Define.InitValue(0) = ""
+                    Define.Tag_treeview = 0
+                    Define.RemoteContorlFlag = 0
+                End Try
+            End Sub)
     End Sub
 End Module
 

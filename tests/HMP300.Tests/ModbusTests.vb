@@ -1,5 +1,3 @@
-Imports System.Threading
-
 ''' <summary>
 ''' Transfers that fail: no module, a closed port, and replies that do not check out.
 ''' </summary>
