@@ -126,7 +126,6 @@ Partial Class FrmMain
         'ToolStripTextBox4
         '
         Me.ToolStripTextBox4.Name = "ToolStripTextBox4"
-        Me.ToolStripTextBox4.AutoSize = False
         Me.ToolStripTextBox4.ReadOnly = True
         Me.ToolStripTextBox4.Size = New System.Drawing.Size(160, 25)
         Me.ToolStripTextBox4.Visible = False

@@ -12,6 +12,7 @@ export HOME="${HMP300_HOME:-$HOME/.hmp300}"
 PAIR="${PAIR:-/tmp/hmp300}"
 mkdir -p "$HOME/.mono" "$PAIR"
 cp stubs/mono-config "$HOME/.mono/config"
+rm -f "$PAIR/app" "$PAIR/module"
 socat pty,raw,echo=0,link="$PAIR/app" pty,raw,echo=0,link="$PAIR/module" &
 trap 'kill $(jobs -p) 2>/dev/null' EXIT
 while [ ! -e "$PAIR/module" ]; do sleep 0.1; done
