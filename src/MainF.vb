@@ -331,7 +331,7 @@ Module MainF
                 String_To_IndataConfig()
 
                 ' The module is re-read before writing so the comparison in WriteConfig is made
-                ' against its current values.
+                ' against its current values. If that read fails, nothing is written.
                 If ReadModConfig() = False Then
                     MsgBox(Common.Info(ParaSet.info_Text.写入数据失败), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                     Define.WorkNum = 0
@@ -340,7 +340,10 @@ Module MainF
                     Config_To_String(1)
                 End If
 
-                If WriteConfig() Then
+                If Define.WorkNum = 0 Then
+                    FrmMain.ToolStripProgressBar1.Visible = False
+                    FrmMain.Button1.Visible = False
+                ElseIf WriteConfig() Then
                     If ReadModConfig() = False Then
                         MsgBox(Common.Info(ParaSet.info_Text.写入数据失败), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                         Define.WorkNum = 0

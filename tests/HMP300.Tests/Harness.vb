@@ -95,6 +95,7 @@ Public Module UI
                     Define.InitValue(0) = ""
                     Define.Tag_treeview = 0
                     Define.RemoteContorlFlag = 0
+                    Define.ModAddr = 1
                 End Try
             End Sub)
     End Sub

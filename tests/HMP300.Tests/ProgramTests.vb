@@ -100,6 +100,17 @@ Public Class ProgramTests
                               main.MenuWrite.PerformClick()
                               UI.Pump(Function() UI.Messages.Contains(Text(ParaSet.info_Text.模块配置写入完成)))
                               Assert.Equal({"register 1406=5", "register 1310=1"}, link.Writes())
+
+                              ' The module answers no reads at another address: the write stops
+                              ' at the failed re-read and sends nothing against the old values.
+                              UI.Messages.Clear()
+                              Define.ModAddr = 2
+                              page.ComboBox4.SelectedIndex = 6
+                              main.MenuWrite.PerformClick()
+                              UI.Pump(Function() UI.Messages.Contains(Text(ParaSet.info_Text.写入数据失败)))
+                              Assert.Equal({Text(ParaSet.info_Text.写入数据失败)}, UI.Messages)
+                              Assert.Equal(2, link.Writes().Length)
+                              Assert.False(main.Button1.Visible)
                           End Sub, link)
         End Using
     End Sub
