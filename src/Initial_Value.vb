@@ -497,7 +497,7 @@ Module Initial_Value
             Define.GetName(a + 5) = "Reserved"
             Define.GetName(a + 6) = "Reserved"
             Define.GetName(a + 8) = "CANBUS Address"
-            Define.GetName(a + 9) = "CANBUS Address"
+            Define.GetName(a + 9) = "Reserved"
             Define.GetName(a + 10) = "USB Enable"
 
 

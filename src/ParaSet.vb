@@ -52,7 +52,7 @@ Module ParaSet
     ''' Index 0 is the definite-time delay and index 1 the inverse-time delay, as in the Chinese
     ''' list.
     ''' </summary>
-    Public DelayType_E() As String = {"Unchange", "Multiply"}
+    Public DelayType_E() As String = {"Definite Time Delay", "Inverse Time Delay"}
     '输入配置
     Public Input_C() As String = {"00 不使用", "01 保留", "02 报警复位", "03 频率电压保护允许", "04 保留", "05 报警应答", "06 轴发合闸反馈", "07 主发运行反馈", "08 保留", "09 保留", "10 保留", "11 保留", "12 保留", "13 保留", "14 保留", "15 保留", "16 保留", "17 保留", "18 保留", "19 保留", "20 保留"}
     ''' <summary>
