@@ -100,10 +100,10 @@ Public Class Frm_Output
             ' The stored value is divided by 10 and shown with one decimal, for example 2200
             ' becomes "220.0". The voltage limits use IndataConfig(1) and the frequency limits use
             ' IndataConfig(22).
-            MyControl3.CTrackValue_init = Format(CDbl(Define.IndataConfig(1) / 10), "0.0")
-            MyControl4.CTrackValue_init = Format(CDbl(Define.IndataConfig(1) / 10), "0.0")
-            MyControl5.CTrackValue_init = Format(CDbl(Define.IndataConfig(22) / 10), "0.0")
-            MyControl6.CTrackValue_init = Format(CDbl(Define.IndataConfig(22) / 10), "0.0")
+            MyControl3.CTrackValue_init = Format(Define.IndataConfig(1) / 10, "0.0")
+            MyControl4.CTrackValue_init = Format(Define.IndataConfig(1) / 10, "0.0")
+            MyControl5.CTrackValue_init = Format(Define.IndataConfig(22) / 10, "0.0")
+            MyControl6.CTrackValue_init = Format(Define.IndataConfig(22) / 10, "0.0")
 
         Catch ex As Exception
             MsgBox(Me.Text & "   " & Common.Info(ParaSet.info_Text.读取配置数据错误))
@@ -115,20 +115,20 @@ Public Class Frm_Output
     Public Sub WriteValue()
         Try
             ' When nothing is selected, SelectedIndex is -1 and that value is stored.
-            Define.IndataConfig(Start_Add + 0 + 1) = CInt(ComboBox1.SelectedIndex)
+            Define.IndataConfig(Start_Add + 0 + 1) = ComboBox1.SelectedIndex
             Define.IndataConfig(Start_Add + 0 + 0) = ComboBox2.SelectedIndex
-            Define.IndataConfig(Start_Add + 6 + 1) = CInt(ComboBox3.SelectedIndex)
+            Define.IndataConfig(Start_Add + 6 + 1) = ComboBox3.SelectedIndex
             Define.IndataConfig(Start_Add + 6 + 0) = ComboBox4.SelectedIndex
 
-            Define.IndataConfig(Start_Add + 0 + 2) = CInt(ComboBox5.SelectedIndex)
-            Define.IndataConfig(Start_Add + 0 + 3) = CInt(ComboBox6.SelectedIndex)
-            Define.IndataConfig(Start_Add + 0 + 4) = CInt(ComboBox7.SelectedIndex)
-            Define.IndataConfig(Start_Add + 0 + 5) = CInt(ComboBox8.SelectedIndex)
+            Define.IndataConfig(Start_Add + 0 + 2) = ComboBox5.SelectedIndex
+            Define.IndataConfig(Start_Add + 0 + 3) = ComboBox6.SelectedIndex
+            Define.IndataConfig(Start_Add + 0 + 4) = ComboBox7.SelectedIndex
+            Define.IndataConfig(Start_Add + 0 + 5) = ComboBox8.SelectedIndex
 
-            Define.IndataConfig(Start_Add + 6 + 2) = CInt(ComboBox9.SelectedIndex)
-            Define.IndataConfig(Start_Add + 6 + 3) = CInt(ComboBox10.SelectedIndex)
-            Define.IndataConfig(Start_Add + 6 + 4) = CInt(ComboBox11.SelectedIndex)
-            Define.IndataConfig(Start_Add + 6 + 5) = CInt(ComboBox12.SelectedIndex)
+            Define.IndataConfig(Start_Add + 6 + 2) = ComboBox9.SelectedIndex
+            Define.IndataConfig(Start_Add + 6 + 3) = ComboBox10.SelectedIndex
+            Define.IndataConfig(Start_Add + 6 + 4) = ComboBox11.SelectedIndex
+            Define.IndataConfig(Start_Add + 6 + 5) = ComboBox12.SelectedIndex
 
             Define.IndataConfig(Start_Add + 12) = MyControl3.CTrackValue
             Define.IndataConfig(Start_Add + 13) = MyControl4.CTrackValue

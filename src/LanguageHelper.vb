@@ -31,7 +31,7 @@ Public Class LanguageHelper
             ApplyResouce(c, res)
             ' ToolStrip items are not in Controls, so strips and their subclasses need their items
             ' walked separately.
-            If c.[GetType] Is GetType(ToolStrip) Or c.GetType.IsSubclassOf(GetType(ToolStrip)) Then
+            If c.GetType Is GetType(ToolStrip) Or c.GetType.IsSubclassOf(GetType(ToolStrip)) Then
                 ApplyResouce(DirectCast(c, ToolStrip), res)
             End If
         Next

@@ -101,18 +101,18 @@ Module MainF
                     ' 1200-1233, 72-82 to 1300-1310, 83-94 to 1600-1611, 95-111 to 1400-1416. For
                     ' example, i = 40 writes address 1202.
                     If i < 22 Then
-                        address = CUShort(1000 + i)
+                        address = 1000 + i
 
 
                     ElseIf i < 38 Then
-                        address = CUShort(1100 + i - 22)
+                        address = 1100 + i - 22
 
 
                     ElseIf i < 72 Then
-                        address = CUShort(1200 + i - 38)
+                        address = 1200 + i - 38
 
                     ElseIf i < 83 Then
-                        address = CUShort(1300 + i - 72)
+                        address = 1300 + i - 72
 
                         ' Index 82 (address 1310) is not written while RealTimeData(74) is below
                         ' 12.
@@ -128,11 +128,11 @@ Module MainF
 
 
                     ElseIf i < 95 Then
-                        address = CUShort(1600 + i - 83)
+                        address = 1600 + i - 83
 
 
                     ElseIf i < 112 Then
-                        address = CUShort(1400 + i - 95)
+                        address = 1400 + i - 95
 
                     Else
                         SkipFlag = True
@@ -185,7 +185,7 @@ Module MainF
         ' This is a step counter. Any failed transfer sets WorkNum to 0, so the next call becomes
         ' step 1 and clears all pending commands. Setting WorkNum to 2 makes the next call poll
         ' again at step 3.
-        Define.WorkNum = Define.WorkNum + CByte(1)
+        Define.WorkNum = Define.WorkNum + 1
 
         Select Case Define.WorkNum
             Case 1 '读实时信息
@@ -256,9 +256,9 @@ Module MainF
                 If Define.RemoteContorlFlag = 0 Then
                     ' Command numbers are 1-based with 0 meaning none, so command 1 targets coil
                     ' 0. With function 5, &HFF00 and 0 are the Modbus coil ON and OFF values.
-                    If Not ReadWriteData(Define.ModAddr, 5, Define.ComCmd.RemoteControl - CUShort(1), 0, 0) Then Define.WorkNum = 0 : Exit Sub
+                    If Not ReadWriteData(Define.ModAddr, 5, Define.ComCmd.RemoteControl - 1, 0, 0) Then Define.WorkNum = 0 : Exit Sub
                 Else
-                    If Not ReadWriteData(Define.ModAddr, 5, Define.ComCmd.RemoteControl - CUShort(1), &HFF00, 0) Then Define.WorkNum = 0 : Exit Sub
+                    If Not ReadWriteData(Define.ModAddr, 5, Define.ComCmd.RemoteControl - 1, &HFF00, 0) Then Define.WorkNum = 0 : Exit Sub
                 End If
                 ' After this, every later command sends &HFF00 until RemoteContorlFlag is set back
                 ' to 0.
