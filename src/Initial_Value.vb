@@ -37,7 +37,6 @@ Module Initial_Value
             Define.GetActionName(a + 14) = "Reserved"
             Define.GetActionName(a + 15) = "Reserved"
 
-            a = 1
             Dim i As Integer
             ' Eight enums with 16 slots each fill indexes 16 to 143. This is the same group layout
             ' the English branch writes out by hand. Slot i of JianKong1 is index 16 + i, and slot

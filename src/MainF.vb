@@ -74,8 +74,6 @@ Module MainF
 
     Private Sub Config_string_addr_init()
 
-        Dim CFG_Counter As UShort = 0
-
     End Sub
 
     Function WriteConfig() As Boolean
