@@ -336,8 +336,6 @@ Module Initial_Value
             Define.GetName(a + 0) = "模块类型"
             Define.GetName(a + 1) = "模块地址"
             Define.GetName(a + 2) = "CANBUS通信波特率"
-            ' These writes are not in index order. Each text goes to its explicit index, so
-            ' reordering these lines changes nothing.
             Define.GetName(a + 4) = "语言选择"
             Define.GetName(a + 3) = "密码设置"
             Define.GetName(a + 5) = "合闸延时"
@@ -450,7 +448,6 @@ Module Initial_Value
             Define.GetName(a + 9) = "Over Current Trip Value"
             Define.GetName(a + 10) = "Over Current Trip Delay(s)"
 
-            ' These writes are out of order. The index alone decides where each text lands.
             Define.GetName(a + 3) = "Rated Reactive(kvar)"
             Define.GetName(a + 4) = "Reserved"
             Define.GetName(a + 2) = "Full kW Rating(kW)"

@@ -169,9 +169,6 @@ Module ParaSet
     End Enum
     '问询
     Structure Points
-        ''' <summary>
-        ''' Dim inside a Structure declares a public field.
-        ''' </summary>
         Dim X As Short
         Dim Y As Short
     End Structure
@@ -212,15 +209,8 @@ Module ParaSet
     '开关输出
     Public Key_Output_C() As String = {"0 不使用", "1 起动按键", "2 停机按键", "3 复位按键", "4 消音按键", "5 机旁模式按键", "6 遥控模式按键"}
     Public Key_Output_E() As String = {"0 No Used", "1 Start Key", "2 Stop Key", "3 Closed Key", "4 Silencer Key", "5 Locale Mode Key", "6 Remote Mode Key"}
-    ''' <summary>
-    ''' VB sizes an array by its upper bound, so this holds four entries, 0 to 3. Each one is
-    ''' Nothing until it is assigned.
-    ''' </summary>
     Public WTS_C(3) As String
     Public WTS_E(3) As String
-    ''' <summary>
-    ''' Upper bound 7 gives eight entries, 0 to 7. Each one is Nothing until it is assigned.
-    ''' </summary>
     Public OPS_C(7) As String
     Public OPS_E(7) As String
     '自定义指示灯
