@@ -122,13 +122,13 @@ Public Class ProgramTests
                               ' The defaults differ from the module's zeros in many settings.
                               UI.OnTick = Sub()
                                               If main.Button1.Visible Then main.Button1.PerformClick()
-                          End Sub
-                       main.MenuWrite.PerformClick()
-                       UI.Pump(Function() UI.Messages.Contains(Text(ParaSet.info_Text.写入数据失败)))
-                       ' The last setting that differs, index 111, is never reached.
-                       Assert.DoesNotContain("register 1416=302", link.Writes())
-                       Assert.Equal(1, Define.CancelFlag)
-                                  End Sub, link)
+                                          End Sub
+                              main.MenuWrite.PerformClick()
+                              UI.Pump(Function() UI.Messages.Contains(Text(ParaSet.info_Text.写入数据失败)))
+                              ' The last setting that differs, index 111, is never reached.
+                              Assert.DoesNotContain("register 1416=302", link.Writes())
+                              Assert.Equal(1, Define.CancelFlag)
+                          End Sub, link)
         End Using
     End Sub
 
